@@ -49,7 +49,7 @@ Partial Public Class Form2
 
                 ' The string is compared after each appended character, and sbuf(10) is not
                 ' cleared between devices.
-                For i = 0 To 35
+                For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = sbuf(10)
                     If "valdania_bl_servo_interface_model_#_001" = sbuf(10) Then
@@ -103,7 +103,7 @@ Partial Public Class Form2
 
             For a = 0 To gNumDevices - 1
 
-                For i = 0 To 35
+                For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = sbuf(10)
                     If "valdania_bl_servo_interface_model_#_001" = sbuf(10) Then

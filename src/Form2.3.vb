@@ -421,7 +421,7 @@ Partial Public Class Form2
                         SI_GetProductString(gNumDevices - 1, buf4(0), 0)
                         If gNumDevices > 0 Then
                             For a = 0 To gNumDevices - 1
-                                For j = 0 To 35
+                                For j = 0 To 38
                                     sbuf(10) = sbuf(10) & Chr(buf4(j))
                                     TextBox8.Text = "zz"
                                     If "valdania_bl_servo_interface_model_#_001" = sbuf(10) Then

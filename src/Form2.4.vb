@@ -7,10 +7,10 @@ Partial Public Class Form2
     ''' <summary>
     ''' Shared frame and parameter store. Bytes 0 to 127 are a fixed pattern rebuilt before every
     ''' send, 128 to 185 are the 58-byte parameter block that files hold, 186 and 187 the checksum,
-    ''' and 188 the end byte 88. Indices 198 to 204 lie past the 189 bytes sent and keep copies of
-    ''' the limits and centre, so the array must hold at least 205 bytes.
+    ''' and 188 the end byte 88. Indices 198 to 206 lie past the 189 bytes sent and keep copies of
+    ''' the limits and centre, so the array must hold at least 207 bytes.
     ''' </summary>
-    Dim write() As Byte
+    Dim write(206) As Byte
 
     ''' <summary>
     ''' Tik and SF declare their own local d, so the checksum never touches this field.
@@ -24,6 +24,36 @@ Partial Public Class Form2
     Dim RC As Integer
     Dim EPAW As Integer
     Dim EPAlo As Integer
+    Dim EPAC As Integer
+    Dim EPAP As Integer
+    Dim RCC As Integer
+
+    Dim buf1 As Integer
+    Dim buf2 As Integer
+    Dim buf3 As Integer
+    Dim buf31 As Integer
+    Dim buf4(255) As Byte
+    Dim buf5() As Byte
+    Dim bufRP(57) As Byte
+    Dim sbuf(10) As String
+    Dim cNumDevices As Integer
+    Dim a As Integer
+    Dim a2 As Integer
+    Dim a3 As Integer
+    Dim b As Integer
+    Dim c As Integer
+    Dim ccc As Integer
+    Dim i As Integer
+    Dim k As Integer
+    Dim sss As Integer
+    Dim mpl As Integer
+    Dim eppos As Integer
+    Dim epneg As Integer
+    Dim L6 As Double
+    Dim L61 As Integer
+    Dim L62 As Double
+    Dim sp As String
+    Dim wshshell As Object
 
     Dim BW As BinaryWriter
     Dim BR As BinaryReader

@@ -448,7 +448,7 @@ Partial Public Class Form2
         SI_GetProductString(gNumDevices - 1, buf4(0), 0)
         If gNumDevices > 0 Then
             For a = 0 To (gNumDevices - 1)
-                For i = 0 To 35
+                For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = "nhy"
                     If "valdania_bl_servo_interface_model_#_001" = sbuf(10) Then
@@ -532,7 +532,7 @@ Partial Public Class Form2
         SI_GetProductString(gNumDevices - 1, buf4(0), 0)
         If gNumDevices > 0 Then
             For a = 0 To (gNumDevices - 1)
-                For i = 0 To 35
+                For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = "nhy"
                     If "valdania_bl_servo_interface_model_#_001" = sbuf(10) Then
