@@ -103,7 +103,7 @@ Partial Public Class Form2
                             End If
 
                             'find the position and round it
-                            'if 65534 then subtract 65534
+                            'above 32767 subtract 65536
 
                             Label7.Text = Math.Round(buf5(i - 35 - 1) * 256 + buf5(i - 34 - 1), 1)
                             'conversion
@@ -113,7 +113,7 @@ Partial Public Class Form2
                             If Label7.Text > 32767 Then
                                 ' 11.3777... is 4096 / 360, so a raw 4096 shows as 360.0. Raw
                                 ' values above 32767 are taken as negative.
-                                Label7.Text = Math.Round((Label7.Text - 65534) / 11.377777777777778, 1)
+                                Label7.Text = Math.Round((Label7.Text - 65536) / 11.377777777777778, 1)
                             Else
                                 Label7.Text = Math.Round(Label7.Text / 11.377777777777778, 1)
                             End If
@@ -313,7 +313,7 @@ Partial Public Class Form2
                                             Label3.Text = Math.Round(write(150) * 256 + write(151), 1)
                                             'conversion
                                             If Label3.Text > 32767 Then
-                                                Label3.Text = Math.Round((Label3.Text - 65534) / 11.377777777777778, 1)
+                                                Label3.Text = Math.Round((Label3.Text - 65536) / 11.377777777777778, 1)
                                             Else
                                                 Label3.Text = Math.Round(Label3.Text / 11.377777777777778, 1)
 

@@ -115,10 +115,10 @@ Partial Public Class Form2
     Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
         If st = 0 Then
             ' The step shrinks as HScrollBar1 rises: (Maximum - Value + 100) \ 50. Example:
-            ' Maximum 1000 and Value 900 give 200 \ 50 = 4 per tick. st flips only when Manual
-            ' lands exactly on the TrackBar value.
+            ' Maximum 1000 and Value 900 give 200 \ 50 = 4 per tick. The way up turns at or past
+            ' TrackBar2, and the way down then lands exactly on TrackBar1.
             Manual.Value = Manual.Value + (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50
-            If Manual.Value = TrackBar2.Value Then
+            If Manual.Value >= TrackBar2.Value Then
                 st = 1
             End If
 

@@ -5,20 +5,20 @@ Partial Public Class Form2
         Dim i As Integer = 0
         RichTextBox1.Text = ""
         For i = 0 To 57
-            TextBox2.Text = TextBox2.Text + bufRP(i) & ","
-            RichTextBox1.Text = RichTextBox1.Text + bufRP(i) & vbCr
+            TextBox2.Text = TextBox2.Text & bufRP(i) & ","
+            RichTextBox1.Text = RichTextBox1.Text & bufRP(i) & vbCr
             ' bufRP(i) lands at write(128 + i), so bufRP(15), bufRP(27) and bufRP(35) become
             ' parameters 143, 155 and 163 below.
             write(128 + i) = bufRP(i)
         Next
         For i = 0 To 57
-            TextBox2.Text = TextBox2.Text + bufRP(i) & ","
-            RichTextBox1.Text = RichTextBox1.Text + bufRP(i) & vbCr
+            TextBox2.Text = TextBox2.Text & bufRP(i) & ","
+            RichTextBox1.Text = RichTextBox1.Text & bufRP(i) & vbCr
             write(128 + i) = bufRP(i)
         Next
         For i = 0 To 57
-            TextBox2.Text = TextBox2.Text + bufRP(i) & ","
-            RichTextBox1.Text = RichTextBox1.Text + bufRP(i) & vbCr
+            TextBox2.Text = TextBox2.Text & bufRP(i) & ","
+            RichTextBox1.Text = RichTextBox1.Text & bufRP(i) & vbCr
             write(128 + i) = bufRP(i)
         Next
         ' Thresholds sit just above the values the option buttons write (10, 20, 50, 80, 254), so
