@@ -116,14 +116,14 @@ Partial Public Class Form2
         If st = 0 Then
             ' The step shrinks as HScrollBar1 rises: (Maximum - Value + 100) \ 50. Example:
             ' Maximum 1000 and Value 900 give 200 \ 50 = 4 per tick. The way up turns at or past
-            ' TrackBar2, and the way down then lands exactly on TrackBar1.
+            ' TrackBar2, and the way down stops at TrackBar1 and turns there.
             Manual.Value = Manual.Value + (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50
             If Manual.Value >= TrackBar2.Value Then
                 st = 1
             End If
 
         Else
-            Manual.Value = Manual.Value - (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50
+            Manual.Value = Math.Max(Manual.Value - (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50, TrackBar1.Value)
 
             If Manual.Value = TrackBar1.Value Then
                 st = 0

@@ -132,7 +132,8 @@ Public Class WindowTests
             f.Step1.Checked = True
             f.START.Checked = True
             Assert.True(Pump(Function() f.Manual.Value > 2000, 5))
-            Assert.True(Pump(Function() f.Manual.Value < 1000, 5))
+            Drag(f.HScrollBar1, 500)
+            Assert.True(Pump(Function() f.Manual.Value = f.TrackBar1.Value, 5))
             Assert.True(Pump(Function() f.Manual.Value > 1500, 5))
             f.START.Checked = False
             stopped = f.Manual.Value
