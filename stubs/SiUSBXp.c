@@ -234,12 +234,14 @@ int SI_Write(int64_t handle, uint8_t *buffer, int bytesToWrite, int *bytesWritte
     if (!p)
         return SI_INVALID_HANDLE;
     *bytesWritten = bytesToWrite;
-    for (i = 0; i < 128 && bytesToWrite == 189; i++)
+    if (bytesToWrite != 189)
+        return SI_SUCCESS;
+    for (i = 0; i < 128; i++)
         if (buffer[i] != 255 - i)
             return SI_SUCCESS;
-    for (i = 128; i < 186 && bytesToWrite == 189; i++)
+    for (i = 128; i < 186; i++)
         sum += buffer[i];
-    if (bytesToWrite != 189 || buffer[186] != sum / 256 || buffer[187] != sum % 256 || buffer[188] != 88)
+    if (buffer[186] != sum / 256 || buffer[187] != sum % 256 || buffer[188] != 88)
         return SI_SUCCESS;
     if (!servo_present())
         return SI_SUCCESS;
