@@ -37,18 +37,18 @@ Partial Public Class Form2
         wshshell = CreateObject("wscript.shell")
         sp = wshshell.specialfolders(16)
 
-        ' The product string is read once, for index gNumDevices - 1, before the count is checked.
-        ' The loop below compares against that one buffer for every device index.
+        ' Each device's product string is read in turn and compared with the interface's name.
         SI_GetNumDevices(gNumDevices)
         sbuf(10) = ""
-        SI_GetProductString(gNumDevices - 1, buf4(0), 0)
 
         If gNumDevices > 0 Then
 
             For a = 0 To gNumDevices - 1
+                sbuf(10) = ""
+                SI_GetProductString(a, buf4(0), 0)
 
-                ' The string is compared after each appended character, and sbuf(10) is not
-                ' cleared between devices.
+                ' The string is compared after each appended character, and sbuf(10) is cleared
+                ' for each device.
                 For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = sbuf(10)
@@ -97,11 +97,12 @@ Partial Public Class Form2
 
         SI_GetNumDevices(gNumDevices)
         sbuf(10) = ""
-        SI_GetProductString(gNumDevices - 1, buf4(0), 0)
 
         If gNumDevices > 0 Then
 
             For a = 0 To gNumDevices - 1
+                sbuf(10) = ""
+                SI_GetProductString(a, buf4(0), 0)
 
                 For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))

@@ -52,14 +52,14 @@ Partial Public Class Form2
 
                 SI_Read(gHandle, buf5(0), buf2, buf31, 0)
                 sbuf(0) = buf2
-                For i = 40 To buf2 - 1
+                For i = 40 To buf2
 
-                    If i > 40 And i < buf2 - 2 Then
+                    If i >= 40 And i <= buf2 Then
                         TextBox3.Text = i
 
-                        ' i sits two past the marker, so the frame starts at buf5(i - 40). The i >
-                        ' 40 guard keeps every offset at index 1 or higher, and i < buf2 - 2 keeps
-                        ' the marker inside the bytes just read.
+                        ' i sits just past the marker, so the frame runs from buf5(i - 40) to
+                        ' buf5(i - 1). i from 40 to buf2 takes every frame that lies wholly inside
+                        ' the bytes just read, the first and the last included.
                         If buf5(i - 2) = 121 And buf5(i - 1) = 122 Then  ' this is last 2 of checksum  121 122
                             sbuf(3) = sbuf(1)
                             c = 1
@@ -418,9 +418,10 @@ Partial Public Class Form2
                         GroupBox12.Enabled = False
                         sbuf(10) = ""
                         SI_GetNumDevices(gNumDevices)
-                        SI_GetProductString(gNumDevices - 1, buf4(0), 0)
                         If gNumDevices > 0 Then
                             For a = 0 To gNumDevices - 1
+                                sbuf(10) = ""
+                                SI_GetProductString(a, buf4(0), 0)
                                 For j = 0 To 38
                                     sbuf(10) = sbuf(10) & Chr(buf4(j))
                                     TextBox8.Text = "zz"

@@ -115,9 +115,9 @@ Partial Public Class Form2
     Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
         If st = 0 Then
             ' The step shrinks as HScrollBar1 rises: (Maximum - Value + 100) \ 50. Example:
-            ' Maximum 1000 and Value 900 give 200 \ 50 = 4 per tick. The way up turns at or past
-            ' TrackBar2, and the way down stops at TrackBar1 and turns there.
-            Manual.Value = Manual.Value + (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50
+            ' Maximum 1000 and Value 900 give 200 \ 50 = 4 per tick. The way up stops at TrackBar2
+            ' and the way down at TrackBar1, and each turns there.
+            Manual.Value = Math.Min(Manual.Value + (HScrollBar1.Maximum - HScrollBar1.Value + 100) \ 50, TrackBar2.Value)
             If Manual.Value >= TrackBar2.Value Then
                 st = 1
             End If
@@ -398,15 +398,15 @@ Partial Public Class Form2
 
         ' A clear bit 0 means Direction is checked. Bytes 201 and 202 hold the two limits in a
         ' direction-independent order: with Direction checked, 129 goes to 201, otherwise to 202.
-        ' Direction_CheckedChanged reads them back the same way.
+        ' Direction_CheckedChanged reads them back the same way, so they are set before the box.
         If write(128) Mod 2 = 0 Then
-            Direction.Checked = True
             write(201) = write(129)
             write(202) = write(137)
+            Direction.Checked = True
         Else
-            Direction.Checked = False
             write(202) = write(129)
             write(201) = write(137)
+            Direction.Checked = False
         End If
         write(198) = write(129)
         write(199) = write(137)
@@ -845,7 +845,7 @@ Partial Public Class Form2
             End If
         End If
 
-        Manual.Value = 1500
+        Manual.Value = If(CheckBox2.Checked, 760, 1500)
 
         Timer1.Stop()
         awrite()
@@ -955,7 +955,7 @@ Partial Public Class Form2
             GroupBox12.Enabled = True
             EPA.Enabled = False
             Manual.Enabled = True
-            Manual.Value = 1500
+            Manual.Value = If(CheckBox2.Checked, 760, 1500)
             ' Timer1 restarts only while RC is 0, so after SF it stays stopped.
             If RC = 0 Then
                 Timer1.Start()
@@ -1013,7 +1013,7 @@ Partial Public Class Form2
             GroupBox12.Enabled = True
             Manual.Enabled = True
             EPA.Enabled = False
-            Manual.Value = 1500
+            Manual.Value = If(CheckBox2.Checked, 760, 1500)
             ' Unlike CheckBox3, this handler also skips Butt2 when RC is not 0.
             If RC = 0 Then
                 Timer1.Start()
@@ -1076,7 +1076,7 @@ Partial Public Class Form2
 
             Manual.Enabled = True
             EPA.Enabled = False
-            Manual.Value = 1500
+            Manual.Value = If(CheckBox2.Checked, 760, 1500)
 
             If RC = 0 Then
                 Timer1.Start()

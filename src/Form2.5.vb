@@ -83,13 +83,13 @@ Partial Public Class Form2
         End If
         ' An even value means bit 0 is clear. EPA_Scroll adds 1 when Direction is unchecked.
         If write(128) Mod 2 = 0 Then
-            Direction.Checked = True
             write(201) = write(129)
             write(202) = write(137)
+            Direction.Checked = True
         Else
-            Direction.Checked = False
             write(202) = write(129)
             write(201) = write(137)
+            Direction.Checked = False
         End If
         ' 201..204 keep copies of the end and center bytes (129, 137, 132, 133) that end-point
         ' setup restores from.
@@ -646,7 +646,7 @@ Partial Public Class Form2
             Label14.Text = "LEFT"
             Label15.Text = "RIGHT"
             Label16.Text = "CENTER"
-            Manual.Value = 1500
+            Manual.Value = If(CheckBox2.Checked, 760, 1500)
             EPAC = 4
             ' Latch the final end and center bytes. For CCW, the end bytes in 129 and 137 are then
             ' swapped.

@@ -382,8 +382,9 @@ Partial Public Class Form2
             Label14.Text = "LEFT"
             Label15.Text = "RIGHT"
             Label16.Text = "CENTER"
-            ' Sends the manual position back to 1500 after the right end point is stored.
-            Manual.Value = 1500
+            ' Sends the manual position back to the centre, 1500 or 760 in Gyro, after the right end
+            ' point is stored.
+            Manual.Value = If(CheckBox2.Checked, 760, 1500)
             ' EPAC 4 matches no branch, so further clicks do nothing until EPAC is set again.
             EPAC = 4
             EPAP = 4
@@ -436,18 +437,19 @@ Partial Public Class Form2
 
 
     ''' <summary>
-    ''' Polls for the interface. The product string is read for device index gNumDevices - 1. It is
-    ''' compared after each byte is appended, so the test succeeds only when the text built so far
-    ''' exactly equals the expected name.
+    ''' Polls for the interface. Each device's product string is read in turn. It is compared
+    ''' after each byte is appended, so the test succeeds only when the text built so far exactly
+    ''' equals the expected name.
     ''' </summary>
     Private Sub Timer12_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer12.Tick
         Dim q As Integer
         Dim w As Integer
         SI_GetNumDevices(gNumDevices)
         sbuf(10) = ""
-        SI_GetProductString(gNumDevices - 1, buf4(0), 0)
         If gNumDevices > 0 Then
             For a = 0 To (gNumDevices - 1)
+                sbuf(10) = ""
+                SI_GetProductString(a, buf4(0), 0)
                 For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = "nhy"
@@ -529,9 +531,10 @@ Partial Public Class Form2
 
         SI_GetNumDevices(gNumDevices)
         sbuf(10) = ""
-        SI_GetProductString(gNumDevices - 1, buf4(0), 0)
         If gNumDevices > 0 Then
             For a = 0 To (gNumDevices - 1)
+                sbuf(10) = ""
+                SI_GetProductString(a, buf4(0), 0)
                 For i = 0 To 38
                     sbuf(10) = sbuf(10) & Chr(buf4(i))
                     TextBox8.Text = "nhy"
@@ -540,7 +543,7 @@ Partial Public Class Form2
 
                         TextBox3.Text = "Connected to DPC-11 interface"
                         Panel1.BackColor = Color.Green
-                        Timer12.Stop()
+                        Timer13.Stop()
                     Else
                         Panel1.BackColor = Color.Red
 

@@ -48,14 +48,15 @@ Partial Public Class Form2
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Try
-            ' Assigning a value outside Minimum..Maximum throws. The catch then clamps the bar and
-            ' rewrites the text to the value actually used.
+            ' Assigning a value outside Minimum..Maximum, or text that is no number, throws. The
+            ' catch then clamps the bar, reading such text as 0, and rewrites the text to the value
+            ' actually used.
             HScrollBar2.Value = CDbl(TextBox18.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value))
         Catch ex As Exception
-            If (CDbl(TextBox18.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) > HScrollBar2.Maximum) Then
+            If (Val(TextBox18.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) > HScrollBar2.Maximum) Then
                 HScrollBar2.Value = HScrollBar2.Maximum
                 TextBox18.Text = Math.Round(HScrollBar2.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
-            ElseIf (CDbl(TextBox18.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) < HScrollBar2.Minimum) Then
+            ElseIf (Val(TextBox18.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) < HScrollBar2.Minimum) Then
                 HScrollBar2.Value = HScrollBar2.Minimum
                 TextBox18.Text = Math.Round(HScrollBar2.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
             End If
@@ -65,10 +66,10 @@ Partial Public Class Form2
         Try
             HScrollBar3.Value = CDbl(TextBox19.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value))
         Catch ex As Exception
-            If (CDbl(TextBox19.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) > HScrollBar3.Maximum) Then
+            If (Val(TextBox19.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) > HScrollBar3.Maximum) Then
                 HScrollBar3.Value = HScrollBar3.Maximum
                 TextBox19.Text = Math.Round(HScrollBar3.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
-            ElseIf (CDbl(TextBox19.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) < HScrollBar3.Minimum) Then
+            ElseIf (Val(TextBox19.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) < HScrollBar3.Minimum) Then
                 HScrollBar3.Value = HScrollBar3.Minimum
                 TextBox19.Text = Math.Round(HScrollBar3.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
             End If
@@ -79,10 +80,10 @@ Partial Public Class Form2
         Try
             HScrollBar4.Value = CInt((TextBox20.Text))
         Catch ex As Exception
-            If (CDbl(TextBox20.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) > HScrollBar4.Maximum) Then
+            If (Val(TextBox20.Text) > HScrollBar4.Maximum) Then
                 HScrollBar4.Value = HScrollBar4.Maximum
                 TextBox20.Text = HScrollBar4.Value
-            ElseIf (CDbl(TextBox20.Text) / (0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value)) < HScrollBar4.Minimum) Then
+            ElseIf (Val(TextBox20.Text) < HScrollBar4.Minimum) Then
                 HScrollBar4.Value = HScrollBar4.Minimum
                 TextBox20.Text = HScrollBar4.Value
             End If
@@ -91,8 +92,8 @@ Partial Public Class Form2
             write(201) = write(129)
             write(202) = write(137)
         Else
-            write(202) = write(137)
-            write(201) = write(129)
+            write(202) = write(129)
+            write(201) = write(137)
         End If
         write(132) = CByte(CInt(((HScrollBar4.Value - 180)) * 11.375 + 2048) \ 256)
         write(133) = CByte(CInt(((HScrollBar4.Value - 180)) * 11.375 + 2048) Mod 256)

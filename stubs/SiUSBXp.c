@@ -4,8 +4,9 @@
  * Lib "SiUSBXp.dll". Every call returns 0 for success, 0xFF when the device index is not there
  * and 0x01 for a closed or unknown handle.
  *
- * SIUSBXP_DEVICES sets how many interfaces are plugged in (default 1, 0 = unplugged) and
- * SIUSBXP_SERVO=0 takes the servo off the bus; both are read on each call.
+ * SIUSBXP_DEVICES sets how many USBXpress devices are plugged in (default 1, 0 = unplugged): the
+ * last of them is the interface, and the others answer with another product string and reach no
+ * servo. SIUSBXP_SERVO=0 takes the servo off the bus. Both are read on each call.
  *
  * A good 189-byte packet (bytes 0-127 run 255 down to 128, 128-185 the settings block, 186-187
  * its sum high and low, 188 is 88) reaches the servo, which then streams 40-byte telemetry
@@ -24,6 +25,7 @@
 #define HANDLES 8
 
 static const char product[] = "valdania_bl_servo_interface_model_#_001";
+static const char other[] = "usbxpress_device";
 
 static uint8_t block[58] = {4, 199, 29, 76, 8, 0, 0, 0, 0, 199, 0, 0, 0, 0, 0, 20, 14, 56, 241, 200,
                             29, 76, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 22, 0, 0, 10};
@@ -32,7 +34,7 @@ static uint32_t travel;
 
 struct port {
     int64_t id; /* the handle, never given out twice */
-    int open, baud;
+    int open, baud, device;
     double opened, last, credit;
     uint32_t next; /* stream byte index of the next byte to arrive */
     uint8_t frame[40];
@@ -115,7 +117,7 @@ static void arrive(struct port *p)
 {
     double t = now();
     long n;
-    if (!servo_present() || !streaming) {
+    if (p->device != devices() - 1 || !servo_present() || !streaming) {
         p->last = t;
         p->credit = 0;
         return;
@@ -146,7 +148,10 @@ int SI_GetProductString(int deviceNum, uint8_t *buffer, int flags)
     (void)flags;
     if (deviceNum < 0 || deviceNum >= devices())
         return SI_DEVICE_NOT_FOUND;
-    memcpy(buffer, product, sizeof product);
+    if (deviceNum == devices() - 1)
+        memcpy(buffer, product, sizeof product);
+    else
+        memcpy(buffer, other, sizeof other);
     return SI_SUCCESS;
 }
 
@@ -162,6 +167,7 @@ int SI_Open(int deviceNum, int64_t *handle)
     memset(&ports[i], 0, sizeof ports[i]);
     ports[i].open = 1;
     ports[i].baud = 9600;
+    ports[i].device = deviceNum;
     ports[i].opened = ports[i].last = now();
     *handle = ports[i].id = ++handles;
     return SI_SUCCESS;
@@ -243,7 +249,7 @@ int SI_Write(int64_t handle, uint8_t *buffer, int bytesToWrite, int *bytesWritte
         sum += buffer[i];
     if (buffer[186] != sum / 256 || buffer[187] != sum % 256 || buffer[188] != 88)
         return SI_SUCCESS;
-    if (!servo_present())
+    if (p->device != devices() - 1 || !servo_present())
         return SI_SUCCESS;
     arrive(p);
     streaming = 1;

@@ -153,6 +153,27 @@ Friend Module Harness
         Return frame(8) * 256 + frame(9)
     End Function
 
+    ''' <summary>
+    ''' Stops the window's polling, reads its queue up to the end of a frame, waits for one whole
+    ''' frame and part of the next, then takes the servo off the bus so that nothing more comes.
+    ''' </summary>
+    Sub LeaveOneFrame(ByVal f As Form2)
+        f.Timer1.Stop()
+        Dim handle = CLng(GetType(Form2).GetField("gHandle", Hidden).GetValue(f))
+        Dim previous, current As Byte, got, waiting, status As Integer
+        Do
+            previous = current
+            Do
+                SI_Read(handle, current, 1, got, 0)
+            Loop Until got = 1
+        Loop Until previous = 121 AndAlso current = 122
+        Do
+            Thread.Sleep(1)
+            SI_CheckRXQueue(handle, waiting, status)
+        Loop Until waiting > 50
+        SetServo(False)
+    End Sub
+
     Sub SetServo(ByVal present As Boolean)
         Environment.SetEnvironmentVariable("SIUSBXP_SERVO", If(present, Nothing, "0"))
     End Sub

@@ -9,6 +9,19 @@ Public Class WindowTests
         Using f = Open()
             Assert.True(Pump(Function() f.Panel1.BackColor = Color.Green, 3))
             Assert.Equal("Connected to DPC-11 interface", f.TextBox3.Text)
+            Dim shown = f.connected.ForeColor
+            Assert.False(Pump(Function() f.connected.ForeColor <> shown, 2.5), "the label keeps blinking")
+        End Using
+        ' Another USBXpress device comes first; the interface is the second.
+        Using f = Open()
+            Environment.SetEnvironmentVariable("SIUSBXP_DEVICES", "2")
+            Try
+                Assert.True(Pump(Function() f.Panel1.BackColor = Color.Green, 3))
+                f.Connect.PerformClick()
+                Assert.True(Pump(Function() f.connected.Text = "Servo Connection is Complete."), f.connected.Text)
+            Finally
+                Environment.SetEnvironmentVariable("SIUSBXP_DEVICES", Nothing)
+            End Try
         End Using
     End Sub
 
@@ -70,6 +83,16 @@ Public Class WindowTests
             Assert.Equal("1500", f.pulse_in.Text)
             Assert.Equal("14", f.Inputvolts1.Text)
             Assert.Equal("116", f.Inputvolts2.Text)
+
+            ' A read that begins on a frame's first byte shows that frame.
+            LeaveOneFrame(f)
+            Try
+                f.Label5.Text = ""
+                f.Timer1.Start()
+                Assert.True(Pump(Function() f.Label5.Text = "7.4", 1), "the frame at the first byte read")
+            Finally
+                SetServo(True)
+            End Try
         End Using
     End Sub
 
@@ -108,6 +131,11 @@ Public Class WindowTests
             Assert.Equal(760, ServoPulse())
             f.Button3.PerformClick()
             Assert.Equal(1060, ServoPulse())
+            f.RadioButton24.Checked = True
+            Assert.Equal(760, f.Manual.Value)
+            f.CheckBox3.Checked = True
+            f.CheckBox3.Checked = False
+            Assert.Equal(760, f.Manual.Value)
             f.CheckBox2.Checked = False
             Assert.Equal("Nomal", f.CheckBox2.Text)
             Assert.Equal("2100", f.Button3.Text)
@@ -129,10 +157,15 @@ Public Class WindowTests
             Wait(1.5)
             Assert.Equal(stopped, f.Manual.Value)
 
+            ' Back from Gyro, Manual's top is TrackBar2's 2100, and the fast step of 32 divides
+            ' neither way.
+            f.CheckBox2.Checked = True
+            f.CheckBox2.Checked = False
             f.Step1.Checked = True
             f.START.Checked = True
             Assert.True(Pump(Function() f.Manual.Value > 2000, 5))
             Drag(f.HScrollBar1, 500)
+            Assert.True(Pump(Function() f.Manual.Value = f.TrackBar2.Value, 5))
             Assert.True(Pump(Function() f.Manual.Value = f.TrackBar1.Value, 5))
             Assert.True(Pump(Function() f.Manual.Value > 1500, 5))
             f.START.Checked = False
@@ -154,9 +187,11 @@ Public Class WindowTests
             Assert.Equal("CCW", f.Direction.Text)
             block = ServoBlock()
             Assert.Equal({5, 199, 114}, At(block, 0, 1, 9))
+            ' Apply in CCW takes the boxes (117 and 205) as they stand; turning back swaps them.
+            f.Button15.PerformClick()
             f.RadioButton23.Checked = True
             block = ServoBlock()
-            Assert.Equal({4, 114, 199}, At(block, 0, 1, 9))
+            Assert.Equal({4, 199, 114}, At(block, 0, 1, 9))
         End Using
     End Sub
 
@@ -295,6 +330,9 @@ Public Class WindowTests
             block = ServoBlock()
             Assert.Equal({65, 249}, At(block, 1, 9))
             Assert.Equal({21, 84, 234, 172, 30, 0}, At(block, 16, 17, 18, 19, 32, 33))
+            f.TextBox18.Text = ""
+            f.Button15.PerformClick()
+            Assert.Equal("88", f.TextBox18.Text)
             Engineering(f)
             f.TabControl1.SelectedTab = f.TabPage2
             f.Button7.Enabled = True
@@ -312,18 +350,21 @@ Public Class WindowTests
 
     <Fact>
     Sub WriteAllAndReadServo()
-        Using f = Connected()
+        Dim given = Factory()
+        given(1) = 150
+        Using f = Connected(given)
             f.RadioButton4.Checked = True
             f.Button6.PerformClick()
             Assert.True(Pump(Function() Messages.Contains("Write All completed."), 3))
             Dim block = ServoBlock()
             Assert.Equal({6, 80}, At(block, 0, 35))
 
+            f.RadioButton24.Checked = True
             f.Button11.PerformClick()
             Assert.True(Pump(Function() Messages.Contains("Servo Parameter Read completed."), 3))
             Assert.True(f.RadioButton1.Checked)
             block = ServoBlock()
-            Assert.Equal({4, 10}, At(block, 0, 35))
+            Assert.Equal({4, 10, 150, 199}, At(block, 0, 35, 1, 9))
         End Using
     End Sub
 
@@ -331,7 +372,7 @@ Public Class WindowTests
     Sub SaveAndOpen_AnHbpFileBringsTheOptionsBack()
         Dim name = Path.Combine(Path.GetTempPath(), "MelreZoTest.HBP")
         Dim block = Factory()
-        block(0) = 5
+        block(1) = 150
         block(15) = 120
         block(27) = 4
         Using f = Connected(block)
@@ -339,16 +380,17 @@ Public Class WindowTests
             Assert.True(Pump(Function() Messages.Contains("Save file was completed."), 3))
             Dim saved = File.ReadAllBytes(name)
             Assert.Equal(58, saved.Length)
-            Assert.Equal({5, 120, 4}, At(saved, 0, 15, 27))
+            Assert.Equal({4, 150, 120, 4}, At(saved, 0, 1, 15, 27))
 
             f.RadioButton6.Checked = True
             f.RadioButton16.Checked = True
-            f.RadioButton23.Checked = True
+            f.RadioButton24.Checked = True
             Accept(f.OpenFileDialog1, name)
             Assert.True(Pump(Function() Messages.Contains("File load has completed."), 3))
             Assert.True(f.RadioButton13.Checked, "speed 120")
             Assert.True(f.RadioButton19.Checked, "dead band 4")
-            Assert.False(f.Direction.Checked)
+            Assert.True(f.Direction.Checked)
+            Assert.Equal({4, 150, 199}, At(ServoBlock(), 0, 1, 9))
         End Using
         File.Delete(name)
     End Sub
