@@ -57,14 +57,15 @@ static int devices(void)
     return v ? atoi(v) : 1;
 }
 
-static int servo_present(void)
+/* Whether the servo is on the bus and p is a handle on the interface, the last device. */
+static int servo_present(const struct port *p)
 {
     const char *v = getenv("SIUSBXP_SERVO");
     if (devices() < 1 || (v && strcmp(v, "0") == 0)) {
         streaming = 0;
         return 0;
     }
-    return 1;
+    return p->device == devices() - 1;
 }
 
 static struct port *port_of(int64_t handle)
@@ -117,7 +118,7 @@ static void arrive(struct port *p)
 {
     double t = now();
     long n;
-    if (p->device != devices() - 1 || !servo_present() || !streaming) {
+    if (!servo_present(p) || !streaming) {
         p->last = t;
         p->credit = 0;
         return;
@@ -249,7 +250,7 @@ int SI_Write(int64_t handle, uint8_t *buffer, int bytesToWrite, int *bytesWritte
         sum += buffer[i];
     if (buffer[186] != sum / 256 || buffer[187] != sum % 256 || buffer[188] != 88)
         return SI_SUCCESS;
-    if (p->device != devices() - 1 || !servo_present())
+    if (!servo_present(p))
         return SI_SUCCESS;
     arrive(p);
     streaming = 1;
