@@ -454,7 +454,7 @@ Partial Public Class Form2
 
         End If
 
-        If Fail_Sfae.Checked = True Then
+        If Fail_Safe.Checked = True Then
             write(128) = write(128) + &H40
         End If
 
@@ -866,7 +866,7 @@ Partial Public Class Form2
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles US.TextChanged
+    Private Sub US_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles US.TextChanged
 
     End Sub
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs)
@@ -877,11 +877,11 @@ Partial Public Class Form2
 
     End Sub
 
-    Private Sub Inputvolts_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inputvolts1.TextChanged
+    Private Sub Inputvolts1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inputvolts1.TextChanged
 
     End Sub
 
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inputvolts2.TextChanged
+    Private Sub Inputvolts2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inputvolts2.TextChanged
 
     End Sub
 
@@ -889,7 +889,7 @@ Partial Public Class Form2
 
     End Sub
 
-    Private Sub TextBox17_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checksum2.TextChanged
+    Private Sub checksum2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checksum2.TextChanged
 
     End Sub
 

@@ -57,7 +57,7 @@ Partial Class Form2
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.FileSystemWatcher1 = New System.IO.FileSystemWatcher()
         Me.Timer8 = New System.Windows.Forms.Timer(Me.components)
-        Me.Fail_Sfae = New System.Windows.Forms.CheckBox()
+        Me.Fail_Safe = New System.Windows.Forms.CheckBox()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button11 = New System.Windows.Forms.Button()
         Me.Direction = New System.Windows.Forms.CheckBox()
@@ -620,16 +620,16 @@ Partial Class Form2
         '
         Me.Timer8.Interval = 40
         '
-        'Fail_Sfae
+        'Fail_Safe
         '
-        Me.Fail_Sfae.Appearance = System.Windows.Forms.Appearance.Button
-        Me.Fail_Sfae.BackColor = System.Drawing.SystemColors.Info
-        Me.Fail_Sfae.Location = New System.Drawing.Point(67, 187)
-        Me.Fail_Sfae.Name = "Fail_Sfae"
-        Me.Fail_Sfae.Size = New System.Drawing.Size(70, 31)
-        Me.Fail_Sfae.TabIndex = 74
-        Me.Fail_Sfae.Text = "Fail_Safe"
-        Me.Fail_Sfae.UseVisualStyleBackColor = False
+        Me.Fail_Safe.Appearance = System.Windows.Forms.Appearance.Button
+        Me.Fail_Safe.BackColor = System.Drawing.SystemColors.Info
+        Me.Fail_Safe.Location = New System.Drawing.Point(67, 187)
+        Me.Fail_Safe.Name = "Fail_Safe"
+        Me.Fail_Safe.Size = New System.Drawing.Size(70, 31)
+        Me.Fail_Safe.TabIndex = 74
+        Me.Fail_Safe.Text = "Fail_Safe"
+        Me.Fail_Safe.UseVisualStyleBackColor = False
         '
         'Button6
         '
@@ -1684,7 +1684,7 @@ Partial Class Form2
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.Fail_Sfae)
+        Me.TabPage2.Controls.Add(Me.Fail_Safe)
         Me.TabPage2.Controls.Add(Me.Button7)
         Me.TabPage2.Controls.Add(Me.Direction)
         Me.TabPage2.Controls.Add(Me.TextBox17)

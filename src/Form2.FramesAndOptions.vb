@@ -87,7 +87,7 @@ Partial Public Class Form2
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents Timer8 As System.Windows.Forms.Timer
-    Friend WithEvents Fail_Sfae As System.Windows.Forms.CheckBox
+    Friend WithEvents Fail_Safe As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Direction As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
@@ -387,11 +387,11 @@ Partial Public Class Form2
         ' the box. The direction block below overwrites 201 and 202, so only the direction bit
         ' decides their order.
         If write(128) \ 64 = 1 Or write(128) \ 64 = 3 Then
-            Fail_Sfae.Checked = True
+            Fail_Safe.Checked = True
             write(201) = write(129)
             write(202) = write(137)
         Else
-            Fail_Sfae.Checked = False
+            Fail_Safe.Checked = False
             write(202) = write(129)
             write(201) = write(137)
         End If
@@ -664,13 +664,13 @@ Partial Public Class Form2
         Label4.Text = Manual.Value
     End Sub
 
-    Private Sub Fail_Sfae_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fail_Sfae.CheckedChanged
+    Private Sub Fail_Safe_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fail_Safe.CheckedChanged
 
-        If Fail_Sfae.Checked = True Then
+        If Fail_Safe.Checked = True Then
 
         End If
 
-        If Fail_Sfae.Checked = False Then
+        If Fail_Safe.Checked = False Then
 
         End If
 

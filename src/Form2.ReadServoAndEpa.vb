@@ -73,11 +73,11 @@ Partial Public Class Form2
 
         ' \ 64 giving 1 or 3 means bit 6 (&H40) is set, the same fail-safe bit EPA_Scroll adds.
         If write(128) \ 64 = 1 Or write(128) \ 64 = 3 Then
-            Fail_Sfae.Checked = True
+            Fail_Safe.Checked = True
             write(201) = write(129)
             write(202) = write(137)
         Else
-            Fail_Sfae.Checked = False
+            Fail_Safe.Checked = False
             write(202) = write(129)
             write(201) = write(137)
         End If
@@ -243,7 +243,7 @@ Partial Public Class Form2
             End If
 
         End If
-        If (Fail_Sfae.Checked = True) Then
+        If (Fail_Safe.Checked = True) Then
             write(128) = write(128) + &H40
         End If
         If (FS_Start.Checked = True) Then

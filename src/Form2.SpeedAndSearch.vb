@@ -9,14 +9,10 @@ Partial Public Class Form2
         Timer1.Stop()
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         ' Byte 143 has to be set before the sum below so that the checksum includes the new value.
         write(143) = 50
         EPAW = 50
@@ -26,8 +22,8 @@ Partial Public Class Form2
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         ' Byte 188 is always 88 and follows the checksum.
         write(188) = 88
 
@@ -52,21 +48,17 @@ Partial Public Class Form2
         Timer1.Stop()
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         write(143) = 60
         EPAW = 60
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         write(188) = 88
 
 
@@ -87,21 +79,17 @@ Partial Public Class Form2
         Timer1.Stop()
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         write(143) = 80
         EPAW = 80
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         write(188) = 88
 
 
@@ -122,21 +110,17 @@ Partial Public Class Form2
         Timer1.Stop()
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         write(143) = 120
         EPAW = 120
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         write(188) = 88
 
 
@@ -156,21 +140,17 @@ Partial Public Class Form2
     Private Sub RadioButton14_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton14.CheckedChanged
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         write(143) = 180
         EPAW = 180
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         write(188) = 88
 
 
@@ -190,21 +170,17 @@ Partial Public Class Form2
     Private Sub RadioButton15_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton15.CheckedChanged
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
         Dim j As Integer
-        Dim i As Integer
-        Dim y As New Integer
         Dim sum As Integer
-        Dim m As New Integer
 
         j = 128
         sum = 0
-        y = 0
         write(143) = 254
         EPAW = 254
         For j = 128 To 185
             sum = sum + write(j)
         Next
-        write(186) = CInt(sum \ (256))
-        write(187) = CInt(sum Mod (256))
+        write(186) = sum \ 256
+        write(187) = sum Mod 256
         write(188) = 88
 
 
@@ -398,7 +374,7 @@ Partial Public Class Form2
     ''' <summary>
     ''' Any change of Button10, checked or unchecked, closes the interface handle.
     ''' </summary>
-    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.CheckedChanged
+    Private Sub Button10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.CheckedChanged
         SI_Close(gHandle)
 
     End Sub
@@ -442,8 +418,6 @@ Partial Public Class Form2
     ''' equals the expected name.
     ''' </summary>
     Private Sub Timer12_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer12.Tick
-        Dim q As Integer
-        Dim w As Integer
         SI_GetNumDevices(gNumDevices)
         sbuf(10) = ""
         If gNumDevices > 0 Then
@@ -520,7 +494,6 @@ Partial Public Class Form2
     ''' before checking again.
     ''' </summary>
     Private Sub Timer13_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer13.Tick
-        Dim q, w As Integer
         If connected.ForeColor = Color.Blue Then
             connected.ForeColor = Color.Red
         Else
@@ -699,14 +672,7 @@ Partial Public Class Form2
 
     Private Sub HScrollBar3_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar3.Scroll
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
-        Dim j As Integer
-        Dim i As Integer
-        Dim y As Integer
-        Dim sum As Integer
-        Dim m As New Integer
 
-        j = 128
-        y = 0
         Timer1.Stop()
         TextBox19.Text = Math.Round(HScrollBar3.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
         TextBox19.Text = Math.Round(HScrollBar3.Value * 0.584615384615385 * Convert.ToDouble(NumericUpDown1.Value), 0)
@@ -726,15 +692,8 @@ Partial Public Class Form2
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         SI_SetFlowControl(gHandle, 0, 1, 0, 0, 0, 0)
-        Dim j As Integer
-        Dim i As Integer
-        Dim y As Integer
-        Dim sum As Integer
-        Dim m As New Integer
 
 
-        j = 128
-        y = 0
         Timer1.Stop()
         ' The limits scale by 1820 per unit, and the negative limit is stored as 16-bit two's
         ' complement. Example with 2: 3640 gives bytes 14 and 56, and 65536 - 3640 = 61896 gives
@@ -781,7 +740,7 @@ Partial Public Class Form2
     ''' Setting2 switches EPA edit mode. When checked, it stops Timer1, unlocks the EPA controls and
     ''' locks the other groups. When unchecked, it reverses this and restarts Timer1.
     ''' </summary>
-    Private Sub CheckBox6_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Setting2.CheckedChanged
+    Private Sub Setting2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Setting2.CheckedChanged
         If Setting2.Checked = False Then
             Timer1.Start()
             Button8.Enabled = False

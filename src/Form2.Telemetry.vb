@@ -16,9 +16,9 @@ Partial Public Class Form2
         Dim g As Object
         Dim j As Integer
 
-        If Fail_Sfae.Checked = True Then
+        If Fail_Safe.Checked = True Then
         End If
-        If Fail_Sfae.Checked = False Then
+        If Fail_Safe.Checked = False Then
         End If
 
         If CheckBox1.Checked = True Then
@@ -484,7 +484,7 @@ Partial Public Class Form2
         Dim g, h, j As Integer
         ' The mode byte starts at 4 normally, 6 once after SA = 1 (SA is then cleared), and 8
         ' whenever RC = 1, which wins over both. Flags are added after: +1 for CCW, +64 for
-        ' Fail_Sfae, +32 for FS_Start. Example: 4 + 1 + 64 = 69.
+        ' Fail_Safe, +32 for FS_Start. Example: 4 + 1 + 64 = 69.
         If SA = 0 Then
             write(128) = 4
         End If
@@ -507,7 +507,7 @@ Partial Public Class Form2
                 Direction.Text = "CCW"
             End If
         End If
-        If Fail_Sfae.Checked = True Then
+        If Fail_Safe.Checked = True Then
             write(128) = write(128) + 64
         End If
         If FS_Start.Checked = True Then

@@ -214,12 +214,12 @@ Public Class WindowTests
     Sub FailSafe_FlagsAndPosition()
         Using f = Connected()
             Engineering(f)
-            f.Fail_Sfae.Checked = True
+            f.Fail_Safe.Checked = True
             f.FS_Start.Checked = True
             Assert.Equal(4 + 64 + 32, ServoBlock()(0))
             f.FS_Start.Checked = False
             Assert.Equal(4 + 64, ServoBlock()(0))
-            f.Fail_Sfae.Checked = False
+            f.Fail_Safe.Checked = False
             f.Button2.PerformClick()
             Assert.Equal(4, ServoBlock()(0))
 
